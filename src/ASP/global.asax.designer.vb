@@ -1,0 +1,10 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace ASP
+<System.Runtime.CompilerServices.CompilerGlobalScope()>
+Public Class global_asax
+    Inherits System.Web.HttpApplication
+End Class
+End Namespace
